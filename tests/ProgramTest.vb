@@ -1,0 +1,53 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Base of the tests. A timer answers each message box that the program opens with strAnswer, and
+''' the file dialog dlgFile with strFileName (Nothing cancels it), so that no test waits for a
+''' person; the text of each message is kept in lstMessages. Dispose removes the options file.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected ReadOnly strOptionsFile As String = Application.StartupPath + "\dsrOptions.xml"
+    Protected strAnswer As String = "OK"
+    Protected dlgFile As FileDialog
+    Protected strFileName As String
+    Protected ReadOnly lstMessages As New List(Of String)
+    Private ReadOnly setAnswered As New HashSet(Of Form)
+    Private ReadOnly tmrAnswer As New Threading.Timer(AddressOf Answer, Nothing, 200, 200)
+
+    Private Shared Function Field(ByVal objOwner As Object, ByVal typOwner As Type, ByVal strName As String) As Object
+        Return typOwner.GetField(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(objOwner)
+    End Function
+
+    Private Sub Answer(ByVal objState As Object)
+        SyncLock setAnswered
+            Dim frmDialog As Form = If(dlgFile Is Nothing, Nothing, Field(dlgFile, GetType(FileDialog), "form"))
+            For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If Not frmOpen.Visible OrElse setAnswered.Contains(frmOpen) Then Continue For
+                If frmOpen Is frmDialog Then
+                    setAnswered.Add(frmOpen)
+                    Dim cboFileName As ComboBox = Field(dlgFile, GetType(FileDialog), "fileNameComboBox")
+                    Dim cmdAnswer As Button = Field(dlgFile, GetType(FileDialog), If(strFileName Is Nothing, "cancelButton", "openSaveButton"))
+                    frmOpen.BeginInvoke(Sub()
+                                            cboFileName.Text = strFileName
+                                            cmdAnswer.PerformClick()
+                                        End Sub)
+                ElseIf frmOpen.GetType().Name = "MessageBoxForm" Then
+                    setAnswered.Add(frmOpen)
+                    lstMessages.Add(Field(frmOpen, frmOpen.GetType(), "msgbox_text"))
+                    Dim cmdButtons = DirectCast(Field(frmOpen, frmOpen.GetType(), "buttons"), Button()).Where(Function(b) b IsNot Nothing)
+                    Dim cmdAnswer As Button = If(cmdButtons.FirstOrDefault(Function(b) b.Text = strAnswer), cmdButtons.Last())
+                    frmOpen.BeginInvoke(New MethodInvoker(AddressOf cmdAnswer.PerformClick))
+                End If
+            Next
+        End SyncLock
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        tmrAnswer.Dispose()
+        IO.File.Delete(strOptionsFile)
+        arlComputers.Clear()
+    End Sub
+
+End Class
