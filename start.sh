@@ -6,7 +6,7 @@ dotnet build src/DiskSpaceReporter.vbproj -nologo -v quiet -clp:ErrorsOnly
 out=src/bin/Debug/net48
 # The Run key of HKLM, which the Options window reads.
 mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
-export COMPUTERNAME="${COMPUTERNAME:-$(hostname)}" MONO_IOMAP=all
+export COMPUTERNAME="${COMPUTERNAME:-$(hostname)}" MONO_IOMAP=all WMI_DRIVE_C="${WMI_DRIVE_C:-/}"
 # A copy of Mono named after the program, so that a second copy finds the first one by its name.
 [ -x "$out/DiskSpaceReporter" ] || cp "$(readlink -f "$(command -v mono)")" "$out/DiskSpaceReporter"
 if [ -z "${DISPLAY:-}" ]; then

@@ -3,7 +3,8 @@
 ''' <summary>
 ''' Base of the tests. A timer answers each message box that the program opens with strAnswer, and
 ''' the file dialog dlgFile with strFileName (Nothing cancels it), so that no test waits for a
-''' person; the text of each message is kept in lstMessages. Dispose removes the options file.
+''' person; the text of each message is kept in lstMessages. Dispose closes the forms and removes
+''' the options file.
 ''' </summary>
 Public MustInherit Class ProgramTest
     Implements IDisposable
@@ -46,6 +47,10 @@ Public MustInherit Class ProgramTest
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         tmrAnswer.Dispose()
+        My.MyProject.Forms.frmAlertWindow = Nothing
+        My.MyProject.Forms.frmAddEditComputer = Nothing
+        My.MyProject.Forms.frmOptions = Nothing
+        My.MyProject.Forms.frmMain = Nothing
         IO.File.Delete(strOptionsFile)
         arlComputers.Clear()
     End Sub

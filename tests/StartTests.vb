@@ -17,9 +17,4 @@ Public Class StartTests
         Assert.Empty(lstMessages)
     End Sub
 
-    Public Overrides Sub Dispose()
-        My.MyProject.Forms.frmMain = Nothing
-        MyBase.Dispose()
-    End Sub
-
 End Class
