@@ -81,6 +81,8 @@ Public Class frmMain
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        ' The tray icon is taken down first, so that it does not outlive the program.
+        nfiDiskSpaceReporter.Visible = False
         Application.Exit()
     End Sub
 
