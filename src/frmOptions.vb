@@ -58,8 +58,8 @@ Public Class frmOptions
         If lvComputers.SelectedItems.Count = 1 Then
             'Get the source item and its new destination index
             lviSelected = lvComputers.SelectedItems.Item(0)
-            ' Only the listview rows move here. arlComputers keeps its order and the hidden "#"
-            ' column keeps each row's old index.
+            ' The row and its entry in arlComputers move together. The hidden "#" column keeps each
+            ' row's old index.
             intSourceIndex = lvComputers.SelectedItems.Item(0).Index
             intDestinationIndex = intSourceIndex - 1
 
@@ -70,6 +70,8 @@ Public Class frmOptions
                 ' A ListViewItem can belong to only one list, so it has to be removed before it is
                 ' inserted again.
                 lvComputers.Items.Insert(intDestinationIndex, lviSelected)
+                ' The entry swaps places with the one above it.
+                arlComputers.Reverse(intDestinationIndex, 2)
 
 
                 'Reset all background coloring
@@ -109,6 +111,8 @@ Public Class frmOptions
                 ' After the removal the next row has shifted into the source index, so inserting
                 ' at source + 1 puts the item after it: A,B,C with A selected becomes B,A,C.
                 lvComputers.Items.Insert(intDestinationIndex, lviSelected)
+                ' The entry swaps places with the one below it.
+                arlComputers.Reverse(intSourceIndex, 2)
 
 
                 'Reset all background coloring

@@ -1,10 +1,11 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Base of the tests. A timer answers each message box that the program opens with strAnswer, and
-''' the file dialog dlgFile with strFileName (Nothing cancels it), so that no test waits for a
-''' person; the text of each message is kept in lstMessages. Dispose closes the forms and removes
-''' the options file.
+''' Base of the tests. A timer answers each message box that the program opens with strAnswer, the
+''' file dialog dlgFile with strFileName (Nothing cancels it) and any other dialog with dlgAnswer
+''' (closing it unless a test says otherwise), so that no test waits for a person; the text of each message is kept in
+''' lstMessages. The Run key that Windows always has is made where it is missing, and the polling
+''' values start as the default file's. Dispose closes the forms and removes the options file.
 ''' </summary>
 Public MustInherit Class ProgramTest
     Implements IDisposable
@@ -13,6 +14,7 @@ Public MustInherit Class ProgramTest
     Protected strAnswer As String = "OK"
     Protected dlgFile As FileDialog
     Protected strFileName As String
+    Protected dlgAnswer As Action(Of Form) = Sub(frmDialog) frmDialog.Close()
     Protected ReadOnly lstMessages As New List(Of String)
     Private ReadOnly setAnswered As New HashSet(Of Form)
     Private ReadOnly tmrAnswer As New Threading.Timer(AddressOf Answer, Nothing, 200, 200)
@@ -40,10 +42,23 @@ Public MustInherit Class ProgramTest
                     Dim cmdButtons = DirectCast(Field(frmOpen, frmOpen.GetType(), "buttons"), Button()).Where(Function(b) b IsNot Nothing)
                     Dim cmdAnswer As Button = If(cmdButtons.FirstOrDefault(Function(b) b.Text = strAnswer), cmdButtons.Last())
                     frmOpen.BeginInvoke(New MethodInvoker(AddressOf cmdAnswer.PerformClick))
+                ElseIf frmOpen.Modal Then
+                    setAnswered.Add(frmOpen)
+                    frmOpen.BeginInvoke(dlgAnswer, frmOpen)
                 End If
             Next
         End SyncLock
     End Sub
+
+    Public Sub New()
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").Close()
+        intPollingInterval = 900000
+        intPollingValue = 2
+    End Sub
+
+    Protected Shared Function ComputerNames() As String()
+        Return arlComputers.Cast(Of String()).Select(Function(strEntry) strEntry(0)).ToArray()
+    End Function
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         tmrAnswer.Dispose()
