@@ -145,6 +145,8 @@ Public Class frmOptions
 
             'Show the frmAddEditComputer form
             frmAddEditComputer.ShowDialog()
+            ' Disposing the default instance gives the next Add or Edit a new, empty form.
+            frmAddEditComputer.Dispose()
 
 
             'Update list
@@ -157,6 +159,7 @@ Public Class frmOptions
     Private Sub AddComputerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddComputerToolStripMenuItem.Click
         'Show the frmAddEditComputer form
         frmAddEditComputer.ShowDialog()
+        frmAddEditComputer.Dispose()
 
 
         'Load computers

@@ -22,4 +22,29 @@ Public Class OptionsTests
         Assert.Equal({"B", "A", "C"}, ComputerNames())
     End Sub
 
+    <Fact>
+    Public Sub AddAfterAnEditAddsANewComputer()
+        Dim strShown As New List(Of String)
+        dlgAnswer = Sub(frmDialog)
+                        Dim frmAddEdit = DirectCast(frmDialog, frmAddEditComputer)
+                        strShown.Add(frmAddEdit.Text + ":" + frmAddEdit.txtComputerName.Text)
+                        If strShown.Count = 1 Then
+                            frmAddEdit.cmdCancel.PerformClick()
+                        Else
+                            frmAddEdit.txtComputerName.Text = "(local)"
+                            frmAddEdit.cboDriveLetter.SelectedItem = "D"
+                            frmAddEdit.txtAlertSize.Text = "100"
+                            frmAddEdit.cmdSave.PerformClick()
+                        End If
+                    End Sub
+        frmOptions.lvComputers.Items(1).Selected = True
+
+        frmOptions.EditComputerToolStripMenuItem.PerformClick()
+        frmOptions.AddComputerToolStripMenuItem.PerformClick()
+
+        Assert.Equal({"DiskSpaceReporter: Edit Computer:B", "DiskSpaceReporter: Add Computer:"}, strShown)
+        Assert.Equal({"A", "B", "C", "(local)"}, ComputerNames())
+        Assert.Equal({"(local)", "D", "100", ""}, DirectCast(arlComputers(3), String()))
+    End Sub
+
 End Class

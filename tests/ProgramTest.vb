@@ -27,9 +27,14 @@ Public MustInherit Class ProgramTest
         SyncLock setAnswered
             Dim frmDialog As Form = If(dlgFile Is Nothing, Nothing, Field(dlgFile, GetType(FileDialog), "form"))
             For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If Not frmOpen.Visible OrElse setAnswered.Contains(frmOpen) Then Continue For
+                If Not frmOpen.Visible OrElse Not setAnswered.Add(frmOpen) Then Continue For
+                ' Once hidden, the form may be shown and answered again.
+                AddHandler frmOpen.VisibleChanged, Sub()
+                                                       SyncLock setAnswered
+                                                           If Not frmOpen.Visible Then setAnswered.Remove(frmOpen)
+                                                       End SyncLock
+                                                   End Sub
                 If frmOpen Is frmDialog Then
-                    setAnswered.Add(frmOpen)
                     Dim cboFileName As ComboBox = Field(dlgFile, GetType(FileDialog), "fileNameComboBox")
                     Dim cmdAnswer As Button = Field(dlgFile, GetType(FileDialog), If(strFileName Is Nothing, "cancelButton", "openSaveButton"))
                     frmOpen.BeginInvoke(Sub()
@@ -37,13 +42,11 @@ Public MustInherit Class ProgramTest
                                             cmdAnswer.PerformClick()
                                         End Sub)
                 ElseIf frmOpen.GetType().Name = "MessageBoxForm" Then
-                    setAnswered.Add(frmOpen)
                     lstMessages.Add(Field(frmOpen, frmOpen.GetType(), "msgbox_text"))
                     Dim cmdButtons = DirectCast(Field(frmOpen, frmOpen.GetType(), "buttons"), Button()).Where(Function(b) b IsNot Nothing)
                     Dim cmdAnswer As Button = If(cmdButtons.FirstOrDefault(Function(b) b.Text = strAnswer), cmdButtons.Last())
                     frmOpen.BeginInvoke(New MethodInvoker(AddressOf cmdAnswer.PerformClick))
                 ElseIf frmOpen.Modal Then
-                    setAnswered.Add(frmOpen)
                     frmOpen.BeginInvoke(dlgAnswer, frmOpen)
                 End If
             Next
