@@ -266,12 +266,12 @@ Public Class frmOptions
     Private Sub ImportOptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportOptionsToolStripMenuItem.Click
         'Try to import specified options file
         If ImportExportOptionsFile(True) Then
+            ' The imported file is loaded and listed whatever the answer below, so that Close does
+            ' not write the computers from before the import over it. Only the check waits for Yes.
+            LoadComputersCollection(Application.StartupPath & "\dsrOptions.xml")
+            LoadComputerInfo()
             'The import was successful, so prompt the user to see if they would like to check the drives with the newly imported settings
             If MessageBox.Show("Import successful." & vbCrLf & vbCrLf & "Would you like to check the imported drives now?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                ' The list is only reloaded on Yes. After a No it keeps showing the computers from
-                ' before the import.
-                LoadComputersCollection(Application.StartupPath & "\dsrOptions.xml")
-                LoadComputerInfo()
                 CheckSizes()
             End If
         Else

@@ -47,4 +47,22 @@ Public Class OptionsTests
         Assert.Equal({"(local)", "D", "100", ""}, DirectCast(arlComputers(3), String()))
     End Sub
 
+    <Fact>
+    Public Sub AnImportAnsweredNoIsKept()
+        Dim strImport As String = IO.Path.Combine(IO.Path.GetTempPath(), "dsrImport.xml")
+        IO.File.WriteAllText(strImport, "<options><computers><computer><name>imported</name><drive>E</drive>" +
+                             "<alert>64</alert></computer></computers><polling><interval>300000</interval>" +
+                             "<value>1</value></polling></options>")
+        dlgFile = frmOptions.ofdOptions
+        strFileName = strImport
+        strAnswer = "No"
+
+        frmOptions.ImportOptionsToolStripMenuItem.PerformClick()
+        IO.File.Delete(strImport)
+
+        Assert.Equal({"imported"}, ComputerNames())
+        Assert.Equal("imported", frmOptions.lvComputers.Items(0).SubItems(1).Text)
+        Assert.StartsWith("Import successful.", Assert.Single(lstMessages))
+    End Sub
+
 End Class
