@@ -184,14 +184,14 @@ Module modDiskSpaceReporter
     ''' </summary>
     Public Function CreateOptionsFile(Optional ByVal blnDefault As Boolean = True) As Boolean
 
-        ' The writer is created outside the Try, so a failure to open the file goes to the caller
-        ' instead of returning False.
-        Dim objXmlTextWriter As New XmlTextWriter(Application.StartupPath + "\dsrOptions.xml", System.Text.Encoding.UTF8)
         Dim objXmlFile As FileInfo
         Dim intCount As Integer
         Dim strComputer() As String
 
         Try
+
+            ' The writer is created inside the Try, so a failure to open the file returns False.
+            Dim objXmlTextWriter As New XmlTextWriter(Application.StartupPath + "\dsrOptions.xml", System.Text.Encoding.UTF8)
 
             With objXmlTextWriter
 

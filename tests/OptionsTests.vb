@@ -65,4 +65,20 @@ Public Class OptionsTests
         Assert.StartsWith("Import successful.", Assert.Single(lstMessages))
     End Sub
 
+    <Fact>
+    Public Sub AnOptionsFileThatCannotBeWrittenAsksToRetry()
+        IO.Directory.CreateDirectory(strOptionsFile)
+        strAnswer = "No"
+        Try
+            Assert.False(CreateOptionsFile(False))
+
+            frmOptions.cmdClose.PerformClick()
+
+            Assert.StartsWith("There was an error creating the DiskSpaceReporter Options file.", Assert.Single(lstMessages))
+            Assert.False(frmOptions.Visible)
+        Finally
+            IO.Directory.Delete(strOptionsFile)
+        End Try
+    End Sub
+
 End Class
