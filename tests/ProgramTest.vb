@@ -59,6 +59,19 @@ Public MustInherit Class ProgramTest
         intPollingValue = 2
     End Sub
 
+    ''' <summary>
+    ''' Shows frmMain, whose Load may end the program. Mono then goes on showing the form that
+    ''' Application.Exit has disposed, and throws. DoEvents takes out the quit that Application.Exit
+    ''' leaves in the queue, so that it ends no dialog of a later test.
+    ''' </summary>
+    Protected Shared Sub ShowMain(ByVal frmMain As frmMain)
+        Try
+            frmMain.Show()
+        Catch ex As ObjectDisposedException
+        End Try
+        Application.DoEvents()
+    End Sub
+
     Protected Shared Function ComputerNames() As String()
         Return arlComputers.Cast(Of String()).Select(Function(strEntry) strEntry(0)).ToArray()
     End Function
