@@ -33,4 +33,23 @@ Public Class CheckTests
         Assert.Empty(arlDetectedDrives)
     End Sub
 
+    <Fact>
+    Public Sub TheAlertShowsARowPerDriveAndClosesWithItsButton()
+        arlDetectedDrives.Add(New String() {"(local)", "C", "512", "100.5"})
+        arlDetectedDrives.Add(New String() {"server", "D", "512", "20"})
+        Dim frmAlert As frmAlertWindow = My.MyProject.Forms.frmAlertWindow
+
+        frmAlert.Show()
+
+        Dim strLabels() As String = frmAlert.Controls.OfType(Of Label).Select(Function(lblRow) lblRow.Text).ToArray()
+        Assert.Equal({"(local)", "C", "100.5", "server", "D", "20"}, strLabels.Skip(strLabels.Length - 6))
+        Assert.Equal(1.0, frmAlert.Opacity)
+        Assert.True(frmAlert.tmrAlertWindow.Enabled)
+        Assert.Equal(6500, frmAlert.tmrAlertWindow.Interval)
+
+        frmAlert.cmdClose.PerformClick()
+
+        Assert.True(frmAlert.IsDisposed)
+    End Sub
+
 End Class

@@ -84,6 +84,7 @@ Public MustInherit Class ProgramTest
         My.MyProject.Forms.frmMain = Nothing
         IO.File.Delete(strOptionsFile)
         arlComputers.Clear()
+        arlDetectedDrives.Clear()
     End Sub
 
 End Class
