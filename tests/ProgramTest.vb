@@ -3,9 +3,10 @@
 ''' <summary>
 ''' Base of the tests. A timer answers each message box that the program opens with strAnswer, the
 ''' file dialog dlgFile with strFileName (Nothing cancels it) and any other dialog with dlgAnswer
-''' (closing it unless a test says otherwise), so that no test waits for a person; the text of each message is kept in
-''' lstMessages. The Run key that Windows always has is made where it is missing, and the polling
-''' values start as the default file's. Dispose closes the forms and removes the options file.
+''' (which closes it unless a test says otherwise), so that no test waits for a person; the text
+''' of each message is kept in lstMessages. The Run key that Windows always has is made where it
+''' is missing, and the polling values start as the default file's. Dispose closes the forms and
+''' removes the options file.
 ''' </summary>
 Public MustInherit Class ProgramTest
     Implements IDisposable
