@@ -2,7 +2,7 @@
 # Builds DiskSpaceReporter and starts it under Mono, with what Windows always has and Mono lacks.
 set -eu
 cd "$(dirname "$0")"
-dotnet build src/DiskSpaceReporter.vbproj -nologo -v quiet "-clp:ErrorsOnly;NoSummary"
+dotnet build src/DiskSpaceReporter.vbproj -nologo -v quiet -clp:ErrorsOnly
 out=src/bin/Debug/net48
 # The Run key of HKLM, which the Options window reads.
 mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
