@@ -37,6 +37,12 @@ Public Class frmAddEditComputer
         Dim arlComputerInfo(3) As String
         Dim strComputerName As String
 
+        ' The entry needs a drive letter to check and an alert size in MB to compare with.
+        If cboDriveLetter.SelectedItem Is Nothing Or Not IsNumeric(txtAlertSize.Text) Then
+            MessageBox.Show("Please select a drive letter and enter the alert size in MB.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
+
         ' Get name of local computer
         strComputerName = Environment.GetEnvironmentVariable("COMPUTERNAME")
 

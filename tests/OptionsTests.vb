@@ -12,15 +12,15 @@ Public Class OptionsTests
     End Sub
 
     ''' <summary>
-    ''' Answers the Add or Edit form with the name given, drive D and 100 MB, then Save, and
+    ''' Answers the Add or Edit form with the name, drive and alert size given, then Save, and
     ''' Cancel where Save leaves the form open.
     ''' </summary>
-    Private Shared Function SaveComputer(ByVal strName As String) As Action(Of Form)
+    Private Shared Function SaveComputer(ByVal strName As String, Optional ByVal strDrive As String = "D", Optional ByVal strAlertSize As String = "100") As Action(Of Form)
         Return Sub(frmDialog)
                    Dim frmAddEdit = DirectCast(frmDialog, frmAddEditComputer)
                    frmAddEdit.txtComputerName.Text = strName
-                   frmAddEdit.cboDriveLetter.SelectedItem = "D"
-                   frmAddEdit.txtAlertSize.Text = "100"
+                   frmAddEdit.cboDriveLetter.SelectedItem = strDrive
+                   frmAddEdit.txtAlertSize.Text = strAlertSize
                    frmAddEdit.cmdSave.PerformClick()
                    If frmAddEdit.Visible Then frmAddEdit.cmdCancel.PerformClick()
                End Sub
@@ -90,6 +90,18 @@ Public Class OptionsTests
         Assert.Equal({"A", "B", "C", "nosuchhost.invalid"}, ComputerNames())
         Assert.Equal(2, lstMessages.Count)
         Assert.All(lstMessages, Sub(strMessage) Assert.StartsWith("The computer name you specified could not be contacted.", strMessage))
+    End Sub
+
+    <Fact>
+    Public Sub SaveNeedsADriveLetterAndANumericAlertSize()
+        For Each dlgSave In {SaveComputer("(local)", Nothing), SaveComputer("(local)", "D", "abc")}
+            dlgAnswer = dlgSave
+            frmOptions.AddComputerToolStripMenuItem.PerformClick()
+        Next
+
+        Assert.Equal({"A", "B", "C"}, ComputerNames())
+        Assert.Equal(2, lstMessages.Count)
+        Assert.All(lstMessages, Sub(strMessage) Assert.Equal("Please select a drive letter and enter the alert size in MB.", strMessage))
     End Sub
 
     <Fact>
