@@ -1,13 +1,14 @@
 Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' The form only hosts the tray icon and timer, so it is kept hidden.
+        ' The form only hosts the tray icon and timer, so it is kept hidden. Showing the form
+        ' sets it visible again after Load, so Shown hides it once more.
         Me.Visible = False
         Try
             'check if there's more than one instance of the program already running
-            ' and if so quit. Keep in mind the program may be 
-            ' renamed ot install and the process name would change then
-            Dim arrProcessesRunning() As Process = System.Diagnostics.Process.GetProcessesByName(My.Application.Info.ProductName)
+            ' and if so quit. The name is this process's own, so a renamed or installed
+            ' program still finds its other copies.
+            Dim arrProcessesRunning() As Process = System.Diagnostics.Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
             ' GetProcessesByName includes this process itself, so a count of one is normal and
             ' anything above means another copy is already running.
             If arrProcessesRunning.Length > 1 Then
@@ -23,6 +24,7 @@ Public Class frmMain
                 ' Checking once here gives a report at startup, since the timer's first Tick only
                 ' comes after a full interval.
                 CheckSizes()
+                tmrDiskSpaceReporter.Interval = intPollingInterval
                 tmrDiskSpaceReporter.Enabled = True
             Else
                 If MessageBox.Show("Unable to locate the DiskSpaceReporter Options file. Would you like to create the default file now?", _
@@ -64,6 +66,10 @@ Public Class frmMain
                                     MessageBoxDefaultButton.Button1)
             Application.Exit()
         End Try
+    End Sub
+
+    Private Sub frmMain_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Me.Visible = False
     End Sub
 
     Private Sub CheckNowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckNowToolStripMenuItem.Click

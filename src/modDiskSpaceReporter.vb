@@ -173,6 +173,8 @@ Module modDiskSpaceReporter
                              MessageBoxButtons.OK, _
                              MessageBoxIcon.Error, _
                              MessageBoxDefaultButton.Button1)
+            ' Polling goes on after a failed check, counted from the end of this pass.
+            frmMain.tmrDiskSpaceReporter.Start()
         End Try
 
     End Sub

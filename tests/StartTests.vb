@@ -21,6 +21,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AFailedCheckKeepsPollingAtTheInterval()
+        ' An alert size that is no number makes each check fail.
+        Environment.SetEnvironmentVariable("WMI_DRIVE_C", IO.Path.GetTempPath())
+        arlComputers.Add(New String() {"(local)", "C", "abc", ""})
+        intPollingInterval = 300000
+        Assert.True(CreateOptionsFile(False))
+
+        frmMain.Show()
+        frmMain.CheckNowToolStripMenuItem.PerformClick()
+
+        Assert.Equal(2, lstMessages.Count)
+        Assert.True(frmMain.tmrDiskSpaceReporter.Enabled)
+        Assert.Equal(300000, frmMain.tmrDiskSpaceReporter.Interval)
+    End Sub
+
+    <Fact>
     Public Sub FirstStartWritesTheDefaultFileOnYes()
         Environment.SetEnvironmentVariable("WMI_DRIVE_C", IO.Path.GetTempPath())
         strAnswer = "Yes"
@@ -51,8 +67,8 @@ Public Class StartTests
     <Fact>
     Public Sub ASecondCopyEnds()
         Assert.True(CreateOptionsFile(True))
-        ' Two processes named after the running program stand for this copy and one started before.
-        Dim strCopy As String = IO.Path.Combine(IO.Path.GetTempPath(), My.MyProject.Application.Info.ProductName)
+        ' Two processes named as this one stand for copies started before.
+        Dim strCopy As String = IO.Path.Combine(IO.Path.GetTempPath(), Process.GetCurrentProcess.ProcessName)
         IO.File.Copy("/bin/sleep", strCopy, True)
         Dim prcCopies() As Process = {Process.Start(strCopy, "30"), Process.Start(strCopy, "30")}
         Try
