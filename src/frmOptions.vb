@@ -8,8 +8,10 @@ Public Class frmOptions
     ''' </summary>
     Private blnOptionsStartup As Boolean
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim reg As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        ' Load only reads the names, so the key is opened read-only and closed at once.
+        Dim reg As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
         Dim names() As [String] = reg.GetValueNames
+        reg.Close()
 
 
         'Disable the check changed event
@@ -304,6 +306,7 @@ Public Class frmOptions
                         ' An existing entry is overwritten too, so it always ends up with the
                         ' current executable path.
                         reg.SetValue("DiskSpaceReporter", Application.ExecutablePath)
+                        reg.Close()
 
                         Exit Sub
                     End If
@@ -318,11 +321,13 @@ Public Class frmOptions
                         ' DeleteValue throws when the value is missing, so the entry is deleted
                         ' only after it has been found.
                         reg.DeleteValue("DiskSpaceReporter")
+                        reg.Close()
 
                         Exit Sub
                     End If
                 Next i
             End If
+            reg.Close()
         End If
     End Sub
 End Class
