@@ -5,7 +5,7 @@ Public Class frmAlertWindow
         Dim ptNewLocation As New Point()
 
         'Method variables
-        intTotalFormHeight = Me.Size.Height + (arlDetectedDrives.Count - 1) * 16 'NOTE: Each element added is 16 points down
+        intTotalFormHeight = Me.Size.Height + (arlDetectedDrives.Count - 1) * 20 'NOTE: Each element added is 20 points down
 
         'Calculate new form location
         ptNewLocation.X = My.Computer.Screen.Bounds.Size.Width - (Me.Size.Width + 35)
@@ -14,7 +14,7 @@ Public Class frmAlertWindow
 
         'Set the form properties
         Me.Location = ptNewLocation
-        ' For example, a 119-high form with three drives becomes 119 + 2 * 16 = 151.
+        ' For example, a 119-high form with three drives becomes 119 + 2 * 20 = 159.
         Me.Height = intTotalFormHeight
 
         Dim strDriveInfo() As String 'Holds the name and drive for enumerating
@@ -25,7 +25,7 @@ Public Class frmAlertWindow
         For i As Integer = 0 To arlDetectedDrives.Count - 1
             ' Each item must be a String array with at least four elements: index 0 computer, 1
             ' drive, 3 free MB. Index 2 is not shown. An empty list runs no rows and shrinks the
-            ' form by 16.
+            ' form by 20.
             strDriveInfo = CType(arlDetectedDrives.Item(i), String())
             lblComputerName = New Label
             lblDriveLetter = New Label
