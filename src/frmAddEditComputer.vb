@@ -48,11 +48,11 @@ Public Class frmAddEditComputer
 
         ' If the computer name matches the name of the local computer, or is (local) then set the computer name to (local).
         ' Otherwise make sure the computer name we selected is actually online to add it
-        If strComputerName = txtComputerName.Text.ToString Or txtComputerName.Text.ToString.ToLower = "(local)" Then
+        If strComputerName = txtComputerName.Text Or txtComputerName.Text.ToLower = "(local)" Then
             ' (local) typed in any case, or the local machine name, is stored as (local).
             arlComputerInfo(0) = "(local)"
-        ElseIf PingComputer(txtComputerName.Text.ToString) = True Then
-            arlComputerInfo(0) = txtComputerName.Text.ToString
+        ElseIf PingComputer(txtComputerName.Text) = True Then
+            arlComputerInfo(0) = txtComputerName.Text
         Else
             ' Cannot ping computer... Ask the user if they want to go on anyway...
             If MessageBox.Show("The computer name you specified could not be contacted. Do you wish to still add this computer?", _
@@ -64,7 +64,7 @@ Public Class frmAddEditComputer
                 Exit Sub
             Else
                 ' Computer must be offline, but the user still wants to add it anyway...
-                arlComputerInfo(0) = txtComputerName.Text.ToString
+                arlComputerInfo(0) = txtComputerName.Text
             End If
 
         End If

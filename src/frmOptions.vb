@@ -10,7 +10,7 @@ Public Class frmOptions
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Load only reads the names, so the key is opened read-only and closed at once.
         Dim reg As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
-        Dim names() As [String] = reg.GetValueNames
+        Dim names() As String = reg.GetValueNames
         reg.Close()
 
 
@@ -295,7 +295,7 @@ Public Class frmOptions
         If blnOptionsStartup = False Then
             ' A value under HKLM Run applies to every user of the machine.
             Dim reg As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-            Dim names() As [String] = reg.GetValueNames
+            Dim names() As String = reg.GetValueNames
 
 
             'Add or remove DiskSpaceReporter value depending on the condition of the checkbox

@@ -226,13 +226,13 @@ Module modDiskSpaceReporter
 
                         .WriteStartElement("computer")
                         .WriteStartElement("name")
-                        .WriteString(strComputer(0).ToString)
+                        .WriteString(strComputer(0))
                         .WriteEndElement()
                         .WriteStartElement("drive")
-                        .WriteString(strComputer(1).ToString)
+                        .WriteString(strComputer(1))
                         .WriteEndElement()
                         .WriteStartElement("alert")
-                        .WriteString(strComputer(2).ToString)
+                        .WriteString(strComputer(2))
                         .WriteEndElement()
                         .WriteEndElement()
                     Next
@@ -349,7 +349,7 @@ Module modDiskSpaceReporter
 
         Catch ex As Exception
             ' After the message the function ends without a Return, so the caller gets False.
-            MessageBox.Show(ex.Message.ToString())
+            MessageBox.Show(ex.Message)
         End Try
 
     End Function
