@@ -88,11 +88,11 @@ Module modDiskSpaceReporter
         Try
 
             Dim strNamespace As String = String.Empty
-            Dim intReturn As Integer = 0
+            Dim intCount As Integer = 0
             Dim bytHoldSizes As Double
             Dim bytHoldThreshold As Double
             Dim blnShowAlert As Boolean = False
-            Dim blnHasAlert As Boolean
+            Dim blnReachable As Boolean
             Dim strEntry() As String
             Dim objWMISearcher As ManagementObjectSearcher
             Dim objWMIObject As ManagementObject
@@ -108,22 +108,22 @@ Module modDiskSpaceReporter
             ' is more that one computer listed.  If so, iterate through all of them,
             ' checking the free space against the threshold specified in each XML
             ' record.
-            For intReturn = 0 To arlComputers.Count - 1
+            For intCount = 0 To arlComputers.Count - 1
 
-                strEntry = arlComputers.Item(intReturn)
+                strEntry = arlComputers.Item(intCount)
 
                 ' Checks if the computer is the local one or a remote one.
                 If strEntry(0).Trim() = "(local)" Then
                     strNamespace = "root\CIMV2"
-                    blnHasAlert = True
+                    blnReachable = True
                 Else
                     strNamespace = "\\" + strEntry(0) + "\root\CIMV2"
-                    blnHasAlert = PingComputer(strEntry(0))
+                    blnReachable = PingComputer(strEntry(0))
                 End If
 
                 ' If the computer is reachable, grab its Win32_LogicalDisk information.  If not,
                 ' simply mark the computer status as "Unreachable".
-                If blnHasAlert = "True" Then
+                If blnReachable = True Then
 
                     ' A drive value of "C" becomes DeviceID='C:'. Backslashes and quotes are
                     ' escaped so the value stays inside the WQL string literal.
@@ -152,7 +152,7 @@ Module modDiskSpaceReporter
                     strEntry(3) = "Unreachable"
                 End If
 
-                arlComputers.Item(intReturn) = strEntry
+                arlComputers.Item(intCount) = strEntry
 
             Next
 
