@@ -5,19 +5,19 @@
 Public Class frmAddEditComputer
 
     Private Sub frmAddEditComputer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim arlSingleComputer() As String
+        Dim strComputerInfo() As String
 
         ' Find out if this is an Add or Edit, and set text
         If txtID.Text <> "" Then
             ' If the txtID does not equal nothing, this is an Edit, not an Add
-            ' Set the arlSingleComputer variable with the info from the arlComputers arrayList
-            arlSingleComputer = arlComputers(CInt(txtID.Text))
+            ' Set the strComputerInfo variable with the info from the arlComputers arrayList
+            strComputerInfo = arlComputers(CInt(txtID.Text))
 
-            ' Set the values of the form to the information in the arlSingleComputer string array
-            txtComputerName.Text = arlSingleComputer(0)
+            ' Set the values of the form to the information in the strComputerInfo string array
+            txtComputerName.Text = strComputerInfo(0)
             ' A value outside the A to Z list leaves no drive selected.
-            cboDriveLetter.SelectedItem = arlSingleComputer(1)
-            txtAlertSize.Text = arlSingleComputer(2)
+            cboDriveLetter.SelectedItem = strComputerInfo(1)
+            txtAlertSize.Text = strComputerInfo(2)
 
             ' Set form title caption
             Me.Text = Application.ProductName & ": Edit Computer"
@@ -34,7 +34,7 @@ Public Class frmAddEditComputer
     ''' </summary>
     Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSave.Click
         ' Declare local variables
-        Dim arlComputerInfo(3) As String
+        Dim strComputerInfo(3) As String
         Dim strComputerName As String
 
         ' The entry needs a drive letter to check and an alert size in MB to compare with.
@@ -50,9 +50,9 @@ Public Class frmAddEditComputer
         ' Otherwise make sure the computer name we selected is actually online to add it
         If strComputerName = txtComputerName.Text Or txtComputerName.Text.ToLower = "(local)" Then
             ' (local) typed in any case, or the local machine name, is stored as (local).
-            arlComputerInfo(0) = "(local)"
+            strComputerInfo(0) = "(local)"
         ElseIf PingComputer(txtComputerName.Text) = True Then
-            arlComputerInfo(0) = txtComputerName.Text
+            strComputerInfo(0) = txtComputerName.Text
         Else
             ' Cannot ping computer... Ask the user if they want to go on anyway...
             If MessageBox.Show("The computer name you specified could not be contacted. Do you wish to still add this computer?", _
@@ -64,27 +64,27 @@ Public Class frmAddEditComputer
                 Exit Sub
             Else
                 ' Computer must be offline, but the user still wants to add it anyway...
-                arlComputerInfo(0) = txtComputerName.Text
+                strComputerInfo(0) = txtComputerName.Text
             End If
 
         End If
 
         ' Store the drive letter
-        arlComputerInfo(1) = CStr(cboDriveLetter.SelectedItem)
+        strComputerInfo(1) = CStr(cboDriveLetter.SelectedItem)
 
         ' Store the alert size
-        arlComputerInfo(2) = txtAlertSize.Text
+        strComputerInfo(2) = txtAlertSize.Text
 
         ' Create extra space for size
-        arlComputerInfo(3) = ""
+        strComputerInfo(3) = ""
 
         ' If this is an edit, the txtID will have the edit ID, put it back into the arlComputers ArrayList
         If txtID.Text <> "" Then
             ' An edit puts a new array at the same index, so the entry keeps its position. CInt
             ' throws if txtID is not numeric.
-            arlComputers.Item(CInt(txtID.Text)) = arlComputerInfo
+            arlComputers.Item(CInt(txtID.Text)) = strComputerInfo
         Else
-            arlComputers.Add(arlComputerInfo)
+            arlComputers.Add(strComputerInfo)
         End If
 
         ' Close the form
