@@ -287,8 +287,8 @@ Module modDiskSpaceReporter
 
         Try
 
-            Dim objClassSR As StreamReader
-            Dim objClassSW As StreamWriter
+            Dim objStreamReader As StreamReader
+            Dim objStreamWriter As StreamWriter
 
             If blnImport = True Then
 
@@ -296,14 +296,14 @@ Module modDiskSpaceReporter
 
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-                        objClassSR = File.OpenText(.FileName)
+                        objStreamReader = File.OpenText(.FileName)
                         ' Importing overwrites dsrOptions.xml in the program folder line by line.
-                        objClassSW = File.CreateText(Application.StartupPath + "\dsrOptions.xml")
-                        Do While objClassSR.Peek() <> -1
-                            objClassSW.WriteLine(objClassSR.ReadLine())
+                        objStreamWriter = File.CreateText(Application.StartupPath + "\dsrOptions.xml")
+                        Do While objStreamReader.Peek() <> -1
+                            objStreamWriter.WriteLine(objStreamReader.ReadLine())
                         Loop
-                        objClassSR.Close()
-                        objClassSW.Close()
+                        objStreamReader.Close()
+                        objStreamWriter.Close()
 
                     Else
 
@@ -323,13 +323,13 @@ Module modDiskSpaceReporter
 
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-                        objClassSW = File.CreateText(.FileName)
-                        objClassSR = File.OpenText(Application.StartupPath + "\dsrOptions.xml")
-                        Do While objClassSR.Peek() <> -1
-                            objClassSW.WriteLine(objClassSR.ReadLine())
+                        objStreamWriter = File.CreateText(.FileName)
+                        objStreamReader = File.OpenText(Application.StartupPath + "\dsrOptions.xml")
+                        Do While objStreamReader.Peek() <> -1
+                            objStreamWriter.WriteLine(objStreamReader.ReadLine())
                         Loop
-                        objClassSR.Close()
-                        objClassSW.Close()
+                        objStreamReader.Close()
+                        objStreamWriter.Close()
 
                     Else
 
